@@ -29,9 +29,9 @@ Public Class MainForm
         ' man.png, pic.png and the dataset file must sit beside the executable. Each copy
         ' overwrites an existing file.
         prd1 = Application.StartupPath  ' Directory that holds the .exe and its support files
-        System.IO.File.Copy(prd1 + "\man.png", "C:\WINDOWS\Temp\visual\man.png", True)
-        System.IO.File.Copy(prd1 + "\pic.png", "C:\WINDOWS\Temp\visual\pic.png", True)
-        System.IO.File.Copy(prd1 + "\Man_position_lowercase.txt", "C:\WINDOWS\Temp\visual\Man_position_lowercase.txt", True)
+        System.IO.File.Copy(prd1 + "/man.png", "C:\WINDOWS\Temp\visual\man.png", True)
+        System.IO.File.Copy(prd1 + "/pic.png", "C:\WINDOWS\Temp\visual\pic.png", True)
+        System.IO.File.Copy(prd1 + "/Man_position_lowercase.txt", "C:\WINDOWS\Temp\visual\Man_position_lowercase.txt", True)
 
         mcl.Set_Object(Me, 100, 96, 0, 0)
         mcl.Set_ChildObject(Me, "pnlhad", 100, 20, 0, 0)
