@@ -238,8 +238,8 @@ Public Class MainForm
         objSWRitter.Close()
         ' The classifier and model are copied from the executable's folder on every submit,
         ' overwriting earlier copies.
-        System.IO.File.Copy(prd1 + "\svm_classify.exe", "C:\WINDOWS\Temp\visual\svm_classify.exe", True)
-        System.IO.File.Copy(prd1 + "\model_comp.txt", "C:\WINDOWS\Temp\visual\model_comp.txt", True)
+        System.IO.File.Copy(prd1 + "/svm_classify.exe", "C:\WINDOWS\Temp\visual\svm_classify.exe", True)
+        System.IO.File.Copy(prd1 + "/model_comp.txt", "C:\WINDOWS\Temp\visual\model_comp.txt", True)
         ' The designer sets FileName to a non-empty default, so this branch runs whether the
         ' sequences were loaded from a file or pasted.
         If OpenFileDialog1.FileName <> "" Then
@@ -506,7 +506,7 @@ Public Class MainForm
             svmfinal = System.IO.File.OpenText("C:\WINDOWS\Temp\visual\svmpat\" & cnt & ".txt")
             Dim lblfinal As String = svmfinal.ReadToEnd
             svmfinal.Close()
-            ArgsToProcess = "/c""C:\WINDOWS\Temp\visual\svm_classify.exe C:\WINDOWS\Temp\visual\svmpat\" & cnt & ".txt C:\WINDOWS\Temp\visual\model_comp.txt C:\WINDOWS\Temp\visual\svmre\" & Flag & ".txt"
+            ArgsToProcess = "/c""C:\WINDOWS\Temp\visual\svm_classify.exe C:\WINDOWS\Temp\visual\svmpat\" & cnt & ".txt C:\WINDOWS\Temp\visual\model_comp.txt C:\WINDOWS\Temp\visual\svmre\" & Flag & ".txt"""
 
             Dim StartInfo As New ProcessStartInfo(ProcessName, ArgsToProcess)
             StartInfo.RedirectStandardOutput = True

@@ -53,4 +53,52 @@ Public Class MainFormTests
             bottom = link.Bottom
         Next
     End Sub
+
+    ' A LinkLabel has no PerformClick: its protected OnLinkClicked raises LinkClicked.
+    Private Shared Sub Raise(ByVal link As LinkLabel)
+        GetType(LinkLabel).GetMethod("OnLinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(link, {New LinkLabelLinkClickedEventArgs(link.Links(0))})
+    End Sub
+
+    ' Submits through the Submit page and returns the lines of complete.txt.
+    Private Function Submit(ByVal fasta As String, ByVal threshold As String) As String()
+        Raise(form.lnklblsubmit)
+        form.TextBox1.Text = fasta
+        form.ComboBox1.Text = threshold
+        form.Button3.PerformClick()
+        Return File.ReadAllText("C:\WINDOWS\Temp\complete.txt").Replace(vbCr, "").Split(ControlChars.Lf)
+    End Function
+
+    <Fact>
+    Public Sub Submit_ReportsEachRecordInOrderWithEveryResidueScoredAndLabelledByTheThreshold()
+        Dim report() As String = Submit(">SP|P1 FIRST CHAIN" & vbCrLf & "MKVLAAGDNWY" & vbCrLf & "QERTH" & vbCrLf & ">SEQ2" & vbCrLf & "ACDEFGHIKLMNPQRSTVWY", "-0.5")
+        Dim labels As New HashSet(Of String)
+        Dim line As Integer = 0
+        For Each record In {Tuple.Create(">SP_P1FIRS", "MKVLAAGDNWYQERTH"), Tuple.Create(">SEQ2", "ACDEFGHIKLMNPQRSTVWY")}
+            Dim sequence As String = record.Item2
+            Assert.Equal("Header: " & record.Item1 & "       Length: " & sequence.Length, report(line))
+            Assert.Equal(sequence, report(line + 1))
+            Dim marker As String = report(line + 2)
+            Assert.Equal(sequence.Length, marker.Length)
+            For i As Integer = 0 To sequence.Length - 1
+                Dim row() As String = report(line + 3 + i).Split(New String() {"     "}, StringSplitOptions.None)
+                Dim notInteracting As Boolean = Double.Parse(row(2)) <= -0.5
+                Assert.Equal({(i + 1).ToString(), sequence(i).ToString(), If(notInteracting, "Not interacting", "interacting")}, {row(0), row(1), row(3)})
+                Assert.Equal(If(notInteracting, " "c, "#"c), marker(i))
+                labels.Add(row(3))
+            Next
+            Assert.Equal("", report(line + 3 + sequence.Length))
+            line += sequence.Length + 4
+        Next
+        Assert.Equal(2, labels.Count)
+        Assert.All(report.Skip(line), Sub(rest) Assert.Equal("", rest))
+    End Sub
+
+    <Fact>
+    Public Sub Submit_AThresholdAboveEveryScoreLeavesNoResidueInteractingAndAnEmptyBoxLeavesAnEmptyReport()
+        Dim report() As String = Submit(">SEQ" & vbCrLf & "MKVLAAGDNWYQERTH", "100")
+        Assert.Equal(New String(" "c, 16), report(2))
+        Assert.All(report.Skip(3).Take(16), Sub(row) Assert.EndsWith("     Not interacting", row))
+
+        Assert.Equal({""}, Submit("", "-0.7"))
+    End Sub
 End Class
