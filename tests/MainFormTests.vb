@@ -101,4 +101,54 @@ Public Class MainFormTests
 
         Assert.Equal({""}, Submit("", "-0.7"))
     End Sub
+
+    <Fact>
+    Public Sub Pages_EachLinkAndItsFooterTwinSetTheTitleAndShowTheBrowserOrTheSubmissionPanel()
+        Dim pages As New List(Of Tuple(Of LinkLabel, String)) From {
+            Tuple.Create(form.lnklblhome, "About PreMieR"), Tuple.Create(form.lnklblfothom, "About PreMieR"),
+            Tuple.Create(form.lnklblabout, "About"),
+            Tuple.Create(form.lnklblsubmit, "PreMieR : Submission Page"), Tuple.Create(form.lnklblfotsub, "PreMieR : Submission Page"),
+            Tuple.Create(form.lnklblcontact, "Contact"), Tuple.Create(form.lnklblfotcnt, "Contact"),
+            Tuple.Create(form.lnklblteam, "Team Members"), Tuple.Create(form.lnklblfottem, "Team Members"),
+            Tuple.Create(form.lnklblsmt, "Supplimentary"), Tuple.Create(form.lnklblfotsmy, "Supplimentary"),
+            Tuple.Create(form.lnklblhelp, "Help"), Tuple.Create(form.lnklblfothlp, "Help")}
+        For Each page In pages
+            Dim submit As Boolean = page.Item2.EndsWith("Submission Page")
+            ' Each link starts from a blank title and the opposite of the area it should show.
+            form.lblcontact.Text = ""
+            form.wbcontact.Visible = submit
+            form.pnlsubmit.Visible = Not submit
+            Raise(page.Item1)
+            Assert.Equal(page.Item2, form.lblcontact.Text)
+            Assert.Equal({Not submit, submit}, {form.wbcontact.Visible, form.pnlsubmit.Visible})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub InputSeq_FillsTheSequenceBoxWithTheChosenFile()
+        Dim input As String = Path.Combine(scratch, "input.txt")
+        File.WriteAllText(input, ">SEQ1" & vbCrLf & "MKVLAAGDNWY")
+        Raise(form.lnklblsubmit)
+        ' As a user would: the path typed into the focused box of the open dialog, then Enter there and
+        ' in the message box that follows.
+        Using timer As New Timer With {.Interval = 500}
+            AddHandler timer.Tick, Sub()
+                                       Dim dialog As Form = Application.OpenForms.Cast(Of Form).Last()
+                                       If dialog Is form Then Return
+                                       If TypeOf dialog.ActiveControl Is ComboBox Then dialog.ActiveControl.Text = input
+                                       dialog.BeginInvoke(New Action(AddressOf CType(dialog.AcceptButton, Button).PerformClick))
+                                   End Sub
+            timer.Start()
+            form.Button2.PerformClick()
+        End Using
+        Assert.Equal(">SEQ1" & vbCrLf & "MKVLAAGDNWY", form.TextBox1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Closing_RemovesTheWorkingFolderAndKeepsTheReport()
+        Submit("", "-0.7")
+        form.Close()
+        Assert.False(Directory.Exists(Visual))
+        Assert.True(File.Exists("C:\WINDOWS\Temp\complete.txt"))
+    End Sub
 End Class
