@@ -17,6 +17,7 @@ Public Class ControlLayoutHelper
     Public Sub Set_Object(ByVal obj As Control, ByVal w As Double, ByVal h As Double, ByVal x As Double, ByVal y As Double)
         Dim bounds As Rectangle = ToPixels(w, h, x, y)
         If TypeOf obj Is Form Then bounds.Offset(area.Location)
+        ' Anchored top left, so that a later resize of the parent does not move it again.
         obj.Anchor = AnchorStyles.Top Or AnchorStyles.Left
         obj.Bounds = bounds
     End Sub
