@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Drives MainForm through its own handlers. Under Mono each "C:\WINDOWS\Temp\..." path is a flat
 ''' name in the current directory, so every test works in a fresh scratch folder.
@@ -46,6 +44,8 @@ Public Class MainFormTests
 
         ' The links stand in the designer's order, each below the last and inside the box.
         Dim box As GroupBox = form.gbintlnk
+        Application.DoEvents()
+        Assert.Equal(Pixels(13, 35, 1, 24), box.Bounds)
         Dim bottom As Integer = box.DisplayRectangle.Top
         For Each link As LinkLabel In {form.lnklblhome, form.lnklblabout, form.lnklblsubmit, form.lnklblcontact, form.lnklblteam, form.lnklblsmt, form.lnklblhelp}
             Assert.True(link.Top >= bottom, link.Text)
