@@ -250,9 +250,8 @@ Public Class MainForm
             Dim count As Integer = 0
             While myfile1.Peek <> -1
                 line = myfile1.ReadLine
-                ' Every line must hold at least one character, because the header test reads the
-                ' first one.
-                If line.Substring(0, 1) = ">" Then
+                ' An empty line, between records or at the end, is not a header and adds nothing.
+                If line.StartsWith(">") Then
                     ' A line break is written only before the second and later headers, so each
                     ' record, header plus all its sequence lines, occupies exactly one line.
                     If count <> 0 Then
@@ -355,7 +354,7 @@ Public Class MainForm
                 Dim stemp As Double = (Regex.Split(temppat, patt(j)).Length - 1) * 100
                 Dim len As Double = temppat.Length
                 Dim repo As Double = stemp / len
-                strfinal = strfinal & Math.Round(repo, 3) & ","
+                strfinal = strfinal & Math.Round(repo, 3).ToString(Globalization.CultureInfo.InvariantCulture) & ","
             Next
             temppat1 = temppat1 & strfinal
             ' This drops the trailing comma, leaving 21 comma-separated values per window.
@@ -457,6 +456,11 @@ Public Class MainForm
         ' The threshold is kept as text and parsed as a Double at each comparison. The box is
         ' editable, so the value is not limited to the listed items.
         Dim threshold As String = ComboBox1.Text
+        If Not Double.TryParse(threshold, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing) Then
+            s_File.Hide()
+            MessageBox.Show("Please give a numeric threshold ")
+            Return
+        End If
 
         Dim objsvmpattern_read1 As New System.IO.StreamReader("C:\WINDOWS\Temp\visual\svmpat.txt")
 
@@ -572,7 +576,7 @@ Public Class MainForm
                 Dim a12 As String = readterm.ReadLine
                 ' A score at or below the threshold means "Not interacting". The 0-based positions
                 ' of these residues are collected in ascending order.
-                If Convert.ToDouble(a12) <= Convert.ToDouble(threshold) Then
+                If Convert.ToDouble(a12, Globalization.CultureInfo.InvariantCulture) <= Convert.ToDouble(threshold, Globalization.CultureInfo.InvariantCulture) Then
                     resloc = resloc & i.ToString & ","
                     writeterm.WriteLine("Not interacting")
                 Else

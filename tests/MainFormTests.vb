@@ -70,7 +70,8 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub Submit_ReportsEachRecordInOrderWithEveryResidueScoredAndLabelledByTheThreshold()
-        Dim report() As String = Submit(">SP|P1 FIRST CHAIN" & vbCrLf & "MKVLAAGDNWY" & vbCrLf & "QERTH" & vbCrLf & ">SEQ2" & vbCrLf & "ACDEFGHIKLMNPQRSTVWY", "-0.5")
+        Dim fasta As String = ">SP|P1 FIRST CHAIN" & vbCrLf & "MKVLAAGDNWY" & vbCrLf & "QERTH" & vbCrLf & ">SEQ2" & vbCrLf & "ACDEFGHIKLMNPQRSTVWY"
+        Dim report() As String = Submit(fasta, "-0.5")
         Dim labels As New HashSet(Of String)
         Dim line As Integer = 0
         For Each record In {Tuple.Create(">SP_P1FIRS", "MKVLAAGDNWYQERTH"), Tuple.Create(">SEQ2", "ACDEFGHIKLMNPQRSTVWY")}
@@ -91,6 +92,16 @@ Public Class MainFormTests
         Next
         Assert.Equal(2, labels.Count)
         Assert.All(report.Skip(line), Sub(rest) Assert.Equal("", rest))
+
+        ' Empty lines between and after the records change nothing, nor does a culture with a decimal comma.
+        Assert.Equal(report, Submit(fasta.Replace(vbCrLf & ">", vbCrLf & vbCrLf & ">") & vbCrLf & vbCrLf, "-0.5"))
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Equal(report, Submit(fasta, "-0.5"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     <Fact>
