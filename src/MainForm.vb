@@ -8,7 +8,7 @@ Public Class MainForm
     ''' <summary>
     ''' Creates the working folders under C:\WINDOWS\Temp\visual, copies the support files there and lays out the controls of the form.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Any folder left by an earlier session is removed first, so numbered per-sequence files
         ' from old runs cannot mix with new ones.
         If My.Computer.FileSystem.DirectoryExists("C:\WINDOWS\Temp\visual") Then
@@ -202,7 +202,7 @@ Public Class MainForm
         Call_Submit()
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnklblabout.LinkClicked
+    Private Sub lnklblabout_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnklblabout.LinkClicked
         Call_About()
     End Sub
 
@@ -677,7 +677,7 @@ Public Class MainForm
 
     End Sub
 
-    Private Sub frmDBView_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub MainForm_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Only the working folder is removed. complete.txt sits one level up, so the last results
         ' survive after the form closes.
         If My.Computer.FileSystem.DirectoryExists("C:\WINDOWS\Temp\visual") Then
