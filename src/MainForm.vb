@@ -25,13 +25,13 @@ Public Class MainForm
         MkDir("C:\WINDOWS\Temp\visual\final")
 
         Dim mcl As New ControlLayoutHelper
-        Dim prd1 As String
+        Dim exeFolder As String
         ' man.png, pic.png and the dataset file must sit beside the executable. Each copy
         ' overwrites an existing file.
-        prd1 = Application.StartupPath  ' Directory that holds the .exe and its support files
-        System.IO.File.Copy(prd1 + "/man.png", "C:\WINDOWS\Temp\visual\man.png", True)
-        System.IO.File.Copy(prd1 + "/pic.png", "C:\WINDOWS\Temp\visual\pic.png", True)
-        System.IO.File.Copy(prd1 + "/Man_position_lowercase.txt", "C:\WINDOWS\Temp\visual\Man_position_lowercase.txt", True)
+        exeFolder = Application.StartupPath  ' Directory that holds the .exe and its support files
+        System.IO.File.Copy(exeFolder + "/man.png", "C:\WINDOWS\Temp\visual\man.png", True)
+        System.IO.File.Copy(exeFolder + "/pic.png", "C:\WINDOWS\Temp\visual\pic.png", True)
+        System.IO.File.Copy(exeFolder + "/Man_position_lowercase.txt", "C:\WINDOWS\Temp\visual\Man_position_lowercase.txt", True)
 
         mcl.Set_Object(Me, 100, 96, 0, 0)
         mcl.Set_ChildObject(Me, "pnlhad", 100, 20, 0, 0)
@@ -226,11 +226,11 @@ Public Class MainForm
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' The splash is shown without blocking. The whole pipeline below runs on the UI thread
         ' until it is hidden.
-        Dim s_File As SplashScreen1 = New SplashScreen1
-        s_File.Show()
+        Dim splash As SplashScreen1 = New SplashScreen1
+        splash.Show()
         Dim objSWRitter As System.IO.StreamWriter
-        Dim prd1 As String
-        prd1 = Application.StartupPath
+        Dim exeFolder As String
+        exeFolder = Application.StartupPath
         ' Input always goes through the text box. A loaded file is first shown there and then
         ' saved from it.
         objSWRitter = New System.IO.StreamWriter("C:\WINDOWS\Temp\visual\seq.txt")
@@ -238,8 +238,8 @@ Public Class MainForm
         objSWRitter.Close()
         ' The classifier and model are copied from the executable's folder on every submit,
         ' overwriting earlier copies.
-        System.IO.File.Copy(prd1 + "/svm_classify.exe", "C:\WINDOWS\Temp\visual\svm_classify.exe", True)
-        System.IO.File.Copy(prd1 + "/model_comp.txt", "C:\WINDOWS\Temp\visual\model_comp.txt", True)
+        System.IO.File.Copy(exeFolder + "/svm_classify.exe", "C:\WINDOWS\Temp\visual\svm_classify.exe", True)
+        System.IO.File.Copy(exeFolder + "/model_comp.txt", "C:\WINDOWS\Temp\visual\model_comp.txt", True)
         ' The designer sets FileName to a non-empty default, so this branch runs whether the
         ' sequences were loaded from a file or pasted.
         If OpenFileDialog1.FileName <> "" Then
@@ -457,7 +457,7 @@ Public Class MainForm
         ' editable, so the value is not limited to the listed items.
         Dim threshold As String = ComboBox1.Text
         If Not Double.TryParse(threshold, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, Nothing) Then
-            s_File.Hide()
+            splash.Hide()
             MessageBox.Show("Please give a numeric threshold ")
             Return
         End If
@@ -548,14 +548,14 @@ Public Class MainForm
                 Dim line As String = headerread.ReadLine
                 Dim seqsplit() As String = line.Split("#")
                 id(loc - 1) = seqsplit(0)
-                Dim a12 As String
-                a12 = seqsplit(2)
+                Dim sequence As String
+                sequence = seqsplit(2)
                 lenall(loc - 1) = seqsplit(2)
                 Dim lent2 As Integer = Len(seqsplit(2))
                 ' This writes one residue per line, so line N pairs with the Nth score from
                 ' svm_classify.
-                For i As Integer = 0 To a12.Length - 1
-                    writeseq.WriteLine(a12(i))
+                For i As Integer = 0 To sequence.Length - 1
+                    writeseq.WriteLine(sequence(i))
                 Next
                 loc = loc + 1
                 writeseq.Close()
@@ -573,10 +573,10 @@ Public Class MainForm
             Dim writeterm As New System.IO.StreamWriter("C:\WINDOWS\Temp\visual\svmfinal1\" & fastacount.ToString + ".txt")
             Dim i As Integer = 0
             While readterm.Peek <> -1
-                Dim a12 As String = readterm.ReadLine
+                Dim score As String = readterm.ReadLine
                 ' A score at or below the threshold means "Not interacting". The 0-based positions
                 ' of these residues are collected in ascending order.
-                If Convert.ToDouble(a12, Globalization.CultureInfo.InvariantCulture) <= Convert.ToDouble(threshold, Globalization.CultureInfo.InvariantCulture) Then
+                If Convert.ToDouble(score, Globalization.CultureInfo.InvariantCulture) <= Convert.ToDouble(threshold, Globalization.CultureInfo.InvariantCulture) Then
                     resloc = resloc & i.ToString & ","
                     writeterm.WriteLine("Not interacting")
                 Else
@@ -641,7 +641,7 @@ Public Class MainForm
             readseq.Close()
             readres3.Close()
         Next
-        s_File.Hide()
+        splash.Hide()
         For fastacount As Integer = 1 To fileCount
             Dim readcom As New System.IO.StreamReader("C:\WINDOWS\Temp\visual\final\" & fastacount.ToString + ".txt")
             readcom.Close()
