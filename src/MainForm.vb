@@ -334,7 +334,6 @@ Public Class MainForm
         While objreadapat.Peek() <> -1
             temppat = objreadapat.ReadLine()
             Dim fastaiden As Integer = 0
-            Dim temppat1 As String = ""
             ' After a header is copied, the next line, the first window of that sequence, is read
             ' so that it is profiled in the same pass.
             If temppat.Substring(0, 1) = ">" Then
@@ -345,8 +344,9 @@ Public Class MainForm
                 End If
             End If
             Dim strfinal As String = ""
-            ' Only indices 0 to 20 are read. patt has 22 slots, and the last one is never filled.
-            For j = 0 To 20
+            ' Only indices 0 to 20, one per letter, are read. patt has 22 slots, and the last one is
+            ' never filled.
+            For j = 0 To aa.Length - 1
                 ' Splitting on a single letter gives one more part than the number of times it
                 ' occurs. None of the 21 letters is a regex metacharacter. Multiplying by 100 and
                 ' dividing by the window length gives a percentage. For example, 3 A's in 23
@@ -356,10 +356,9 @@ Public Class MainForm
                 Dim repo As Double = stemp / len
                 strfinal = strfinal & Math.Round(repo, 3).ToString(Globalization.CultureInfo.InvariantCulture) & ","
             Next
-            temppat1 = temppat1 & strfinal
             ' This drops the trailing comma, leaving 21 comma-separated values per window.
-            temppat1 = temppat1.Substring(0, temppat1.Length - 1)
-            objwrite.Write(temppat1)
+            strfinal = strfinal.Substring(0, strfinal.Length - 1)
+            objwrite.Write(strfinal)
             objwrite.Write(vbNewLine)
             fastaiden = fastaiden + 1
         End While
@@ -367,17 +366,14 @@ Public Class MainForm
         objreadapat.Close()
 
         '=================generating svm for pattern terminal+++++++++++++++++
-        Dim Flag_F As Integer = 1
         Dim objreadapat1 As New System.IO.StreamReader("C:\WINDOWS\Temp\visual\aminopat.txt")
         Dim objwriteapat1 As New System.IO.StreamWriter("C:\WINDOWS\Temp\visual\svmpatt.txt")
-        Dim strlabel1 As String
         Dim strpat1 As String
         While objreadapat1.Peek <> -1
             strpat1 = objreadapat1.ReadLine()
             If strpat1.Substring(0, 1) = ">" Then
                 objwriteapat1.WriteLine(strpat1)
             Else
-                Dim lenpat As Integer = Regex.Split(strpat1, ",").Length - 1
                 Dim stringseq() As String = strpat1.Split(",")
                 ' Each window becomes one line for svm_classify: a fixed label of 0, then 1-based
                 ' index:value pairs from 1 to 21, e.g. "0 1:13.043 2:0 ...".
@@ -394,21 +390,14 @@ Public Class MainForm
         objwriteapat1.Dispose()
 
         Dim objsvmpatt As New System.IO.StreamReader("C:\WINDOWS\Temp\visual\svmpatt.txt")
-        Dim sttsvmpatt As String = ""
         Dim objwriteapat2 As New System.IO.StreamWriter("C:\WINDOWS\Temp\visual\svmpat.txt")
 
         While objsvmpatt.Peek <> -1
-            Dim m As Integer = 0
             Dim tempvar As String = objsvmpatt.ReadLine
-            Dim tempvar1 As String = ""
             ' Math.Round prints an exact zero as "0". This rewrites such features as "0.000".
             ' Every feature is followed by a space, so the last one is matched too.
-            tempvar1 = tempvar.Replace(":0 ", ":0.000 ")
-            sttsvmpatt = tempvar1
-            objwriteapat2.Write(sttsvmpatt)
+            objwriteapat2.Write(tempvar.Replace(":0 ", ":0.000 "))
             objwriteapat2.Write(vbNewLine)
-
-            m = m + 1
         End While
         objwriteapat2.Close()
         objsvmpatt.Close()
@@ -551,7 +540,6 @@ Public Class MainForm
                 Dim sequence As String
                 sequence = seqsplit(2)
                 lenall(loc - 1) = seqsplit(2)
-                Dim lent2 As Integer = Len(seqsplit(2))
                 ' This writes one residue per line, so line N pairs with the Nth score from
                 ' svm_classify.
                 For i As Integer = 0 To sequence.Length - 1
@@ -598,7 +586,6 @@ Public Class MainForm
         Next
         loc = 1
 
-        Dim resloccount As String = ""
         For fastacount As Integer = 1 To count1 + 1
             Dim readcom As New System.IO.StreamReader("C:\WINDOWS\Temp\visual\svmfinal\" & fastacount.ToString + ".txt")
             Dim writeterm As New System.IO.StreamWriter("C:\WINDOWS\Temp\visual\final\" & fastacount.ToString + ".txt")
@@ -621,7 +608,6 @@ Public Class MainForm
                 ' example, with threshold -0.7 and scores -1.2 and -0.3, the list is "0" and the
                 ' marker line is " #".
                 If rateloc < rate AndAlso i1 = allres1(rateloc) Then
-                    resloccount = resloccount + "#"
                     writeterm.Write(" ")
                     rateloc = rateloc + 1
                 Else
